@@ -19,11 +19,12 @@ Public Class ConnectionsStringsService
     Private Shared ReadOnly cache As New Dictionary(Of String, String)
 
     Public Function GetConnectionString(ByVal Server As String, ByVal ModuleId As String) As String Implements IConnectionsStrings.GetConnectionString
+        Dim key As String = Server & "/" & ModuleId
         SyncLock cache
-            If Not cache.ContainsKey(Server & "/" & ModuleId) Then
-                cache(Server & "/" & ModuleId) = New clsConnectionsStrings(user, password).getConnectionString(Server, ModuleId)
+            If Not cache.ContainsKey(key) Then
+                cache(key) = New clsConnectionsStrings(user, password).getConnectionString(Server, ModuleId)
             End If
-            Return cache(Server & "/" & ModuleId)
+            Return cache(key)
         End SyncLock
     End Function
 
