@@ -3,9 +3,12 @@ Public Class frmAdmonConnectionsStringsTests
 
     Private ReadOnly fileName As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ConnectionsStrings.xml")
     Private ReadOnly sample As Byte() = IO.File.ReadAllBytes(fileName)
-    Private ReadOnly form As New AdmonConnectionStrings.frmAdmonConnectionsStrings
+    Private ReadOnly form As AdmonConnectionStrings.frmAdmonConnectionsStrings
 
     Public Sub New()
+        ' As the program's start does (My/Application.Designer.vb).
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        form = New AdmonConnectionStrings.frmAdmonConnectionsStrings
         form.Show()
     End Sub
 
