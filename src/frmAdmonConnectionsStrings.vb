@@ -68,7 +68,13 @@ Public Class frmAdmonConnectionsStrings
                         If (Not (bXito)) Then Exit For
                     Next
                     Dim xService As New svcConnectionsStrings.ConnectionsStringsClient
-                    xService.CacheReset()
+                    Try
+                        xService.CacheReset()
+                        xService.Close()
+                    Catch
+                        xService.Abort()
+                        Throw
+                    End Try
                 Catch ex As Exception
                     bXito = False
                     msg = ex.Message
