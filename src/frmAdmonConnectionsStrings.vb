@@ -51,7 +51,7 @@ Public Class frmAdmonConnectionsStrings
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim bXito As Boolean = False
+        Dim bExito As Boolean = False
         Dim ds As DataSet
         Dim msg As String = ""
         If Not (cs Is Nothing) Then
@@ -62,10 +62,10 @@ Public Class frmAdmonConnectionsStrings
                 ds = dsConnectionsStrings.GetChanges
                 Try
                     For Each dr As DataRow In ds.Tables(0).Rows
-                        bXito = cs.modConnectionString(dr.Item("Server"), dr.Item("Module"), dr.Item("ConnectionString"))
+                        bExito = cs.modConnectionString(dr.Item("Server"), dr.Item("Module"), dr.Item("ConnectionString"))
                         ' Stops at the first row that fails; rows already saved stay saved, and
                         ' CacheReset still runs below.
-                        If (Not (bXito)) Then Exit For
+                        If (Not (bExito)) Then Exit For
                     Next
                     Dim xService As New svcConnectionsStrings.ConnectionsStringsClient
                     Try
@@ -76,10 +76,10 @@ Public Class frmAdmonConnectionsStrings
                         Throw
                     End Try
                 Catch ex As Exception
-                    bXito = False
+                    bExito = False
                     msg = ex.Message
                 End Try
-                If bXito Then
+                If bExito Then
                     MessageBox.Show("Se guardaron los cambios con éxito", "Información", MessageBoxButtons.OK)
                 Else
                     ' msg stays empty when a row returns False without throwing.
